@@ -30,12 +30,13 @@ Public Class RSortEdit
             MsgBox("已移到最下面")
             Exit Sub
         Else
-            ' Swap with the item below: reinserting it at FF pushes the selected item to FF + 1.
-            ' Example: selected at 1, item 2 is removed and inserted at 1, so the selection ends
-            ' at 2.
+            ' Swap with the item below: reinserting it at FF pushes the selected item to FF + 1,
+            ' where it is selected again. Example: selected at 1, item 2 is removed and inserted at
+            ' 1, so the selection ends at 2.
             Dim text As String = CType(ListBox1.Items(ListBox1.SelectedIndex + 1), String)
             Me.ListBox1.Items.RemoveAt(FF + 1)
             Me.ListBox1.Items.Insert(FF, text)
+            Me.ListBox1.SelectedIndex = FF + 1
         End If
     End Sub
 

@@ -48,6 +48,7 @@ Public Class Room
             Dim text As String = CType(ListBox1.Items(ListBox1.SelectedIndex + 1), String)
             Me.ListBox1.Items.RemoveAt(FF + 1)
             Me.ListBox1.Items.Insert(FF, text)
+            Me.ListBox1.SelectedIndex = FF + 1
         End If
     End Sub
 

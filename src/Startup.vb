@@ -16,8 +16,6 @@ Public Class Startup
         Me.Location = New Point(Math.Round((Screen.PrimaryScreen.Bounds.Width - Me.Width) / 2, 0), Math.Round((Screen.PrimaryScreen.Bounds.Height - Me.Height) / 2 - 20, 0))
         Label1.Text = "系統版本：" & Application.ProductVersion
 
-        Dim cs As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data source=" & My.Settings.DataBasePath '建立好連線路徑
-        Dim mConnection As New System.Data.OleDb.OleDbConnection(cs)
         Dim i As Integer
         If My.Settings.FirstStart = 0 Then
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\temp.txt") Then
@@ -34,6 +32,9 @@ Public Class Startup
         Else
             'Do Nothing
         End If
+
+        Dim cs As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data source=" & My.Settings.DataBasePath '建立好連線路徑
+        Dim mConnection As New System.Data.OleDb.OleDbConnection(cs)
 
         Try
             mConnection.Open()
