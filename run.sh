@@ -27,10 +27,12 @@ fi
 if [ "${1:-}" = test ]; then
   dotnet build tests/tests.vbproj -v q -nologo
   runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tools/nunit3-console.exe"
-  mono "$runner" tests/bin/Debug/net48/tests.dll --noresult | tee /tmp/nunit.log
+  log=$(mktemp)
+  status=0
+  mono "$runner" tests/bin/Debug/net48/tests.dll --noresult | tee "$log" || status=$?
   # The closing line, in the plain form that CI reads.
-  sed -n 's/.*Test Count: [0-9]*, Passed: \([0-9]*\), Failed: \([0-9]*\).*/\1 passed, \2 failed/p' /tmp/nunit.log
-  ! grep -q "Overall result: Failed" /tmp/nunit.log
+  sed -n 's/.*Test Count: [0-9]*, Passed: \([0-9]*\), Failed: \([0-9]*\).*/\1 passed, \2 failed/p' "$log"
+  exit $status
 else
   dotnet build src/part.vbproj -v q -nologo
   app=src/bin/Debug/net48
