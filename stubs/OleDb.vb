@@ -64,7 +64,7 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbDataAdapter
         Implements IDisposable
 
-        Private Adapter As New SqliteDataAdapter
+        Private ReadOnly Adapter As New SqliteDataAdapter
 
         Public Sub New()
         End Sub
