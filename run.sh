@@ -20,6 +20,7 @@ mkdir -p "$registry"
 [ -f "$registry/values.xml" ] || cp stubs/windowmetrics.xml "$registry/values.xml"
 if [ -z "${DISPLAY:-}" ]; then
   Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  trap "kill $! 2>/dev/null" EXIT
   export DISPLAY=:99
   sleep 1
 fi
