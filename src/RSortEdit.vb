@@ -3,13 +3,15 @@ Imports System.IO
 Public Class RSortEdit
 
     Private Sub RSortEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The file must exist and hold at least one line, because index 0 is selected below.
+        ' The file must exist; index 0 is selected below when it holds at least one line.
         Dim lines() As String = System.IO.File.ReadAllLines(Application.StartupPath & "\Revonation_List.txt")
         ListBox1.Items.Clear()
         Me.ListBox1.Items.AddRange(lines)
         ' Opens the window near the cursor, 50 pixels left of it and 200 above it.
         Me.Location = New System.Drawing.Point(MousePosition.X - 50, MousePosition.Y - 200)
-        Me.ListBox1.SelectedIndex = 0
+        If ListBox1.Items.Count > 0 Then
+            Me.ListBox1.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -26,7 +28,7 @@ Public Class RSortEdit
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim FF As Integer = ListBox1.SelectedIndex
-        If FF >= ListBox1.Items.Count - 1 Then
+        If FF < 0 Or FF >= ListBox1.Items.Count - 1 Then
             MsgBox("已移到最下面")
             Exit Sub
         Else
@@ -42,6 +44,9 @@ Public Class RSortEdit
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim strInput As String = InputBox("請輸入新增項目名稱")
+        If strInput = "" Then
+            Exit Sub
+        End If
         ListBox1.Items.Add(strInput)
         Me.ListBox1.SelectedIndex = Me.ListBox1.Items.Count - 1
     End Sub

@@ -14,14 +14,16 @@ Public Class Room
     ''' </summary>
     Dim conn As OleDbConnection = New OleDbConnection(DBstr)
     Private Sub RSortEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The file must exist and hold at least one line, because index 0 is selected below.
+        ' The file must exist; index 0 is selected below when it holds at least one line.
         Dim lines() As String = System.IO.File.ReadAllLines(Application.StartupPath & "\Room_Sort.txt")
         ListBox1.Items.Clear()
         Me.ListBox1.Items.AddRange(lines)
         Me.Location = New System.Drawing.Point(MousePosition.X - 50, MousePosition.Y - 200)
         ' Setting the index raises SelectedIndexChanged, which fills the room-name list for the
         ' first category.
-        Me.ListBox1.SelectedIndex = 0
+        If ListBox1.Items.Count > 0 Then
+            Me.ListBox1.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -41,7 +43,7 @@ Public Class Room
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim FF As Integer = ListBox1.SelectedIndex
-        If FF >= ListBox1.Items.Count - 1 Then
+        If FF < 0 Or FF >= ListBox1.Items.Count - 1 Then
             MsgBox("已移到最下面")
             Exit Sub
         Else
@@ -54,6 +56,9 @@ Public Class Room
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim strInput As String = InputBox("請輸入新增項目名稱")
+        If strInput = "" Then
+            Exit Sub
+        End If
         ListBox1.Items.Add(strInput)
         ' Selecting the new category runs the room-name query for it.
         Me.ListBox1.SelectedIndex = Me.ListBox1.Items.Count - 1
@@ -113,6 +118,10 @@ Public Class Room
             Case Else
         End Select
         Dim strInput As String = InputBox("請輸入資料")
+        If strInput = "" Then
+            conn.Close()
+            Exit Sub
+        End If
 
         Dim insertCmd As String = "Insert Into Room_List(類型,名稱)Values(?,?)"
         Dim command As New OleDbCommand(insertCmd, conn)

@@ -48,6 +48,7 @@ Public Class Startup
             Button1.Enabled = False
             Button2.Enabled = False
         End If
+        mConnection.Close()
 
         If My.Computer.FileSystem.FileExists("\\fileserver.example\共用資料夾\公用資料\軟體\室內裝修估價系統\Version.txt") Then
             Dim v() As String = System.IO.File.ReadAllLines("\\fileserver.example\共用資料夾\公用資料\軟體\室內裝修估價系統\Version.txt")
@@ -56,7 +57,7 @@ Public Class Startup
             For i = 0 To v(0).Split(".").Count - 1
                 If Val(NewVersion(i)) > Val(Localversion(i)) Then
                     Try
-                        Dim sw As New System.IO.StreamWriter(Application.StartupPath & "\temp.txt", True)
+                        Dim sw As New System.IO.StreamWriter(Application.StartupPath & "\temp.txt", False)
                         sw.WriteLine(My.Settings.NASIP)
                         sw.WriteLine(My.Settings.NASACC)
                         sw.WriteLine(My.Settings.NASPWD)
@@ -66,7 +67,7 @@ Public Class Startup
                         sw.Close()
                         Process.Start("\\fileserver.example\共用資料夾\公用資料\軟體\室內裝修估價系統\Update.bat")
                     Catch ex As Exception
-                        'Do Nothing
+                        MsgBox(ex.Message)
                     End Try
                     Exit For
                 ElseIf Val(NewVersion(i)) < Val(Localversion(i)) Then

@@ -3,8 +3,8 @@ Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' What the tests share: a database made from src/schema.sql and named in My.Settings, the files
-''' beside the program, and a watcher that reads and closes the program's message boxes and
-''' answers its input boxes.
+''' beside the program, and a watcher that reads and closes the program's message boxes, answers
+''' its input boxes and records the errors that reach Application.ThreadException.
 ''' </summary>
 Public Module Helpers
 
@@ -45,6 +45,11 @@ Public Class Dialogs
 
     Public Sub New(ParamArray answers() As String)
         Me.Answers = New Queue(Of String)(answers)
+        AddHandler Application.ThreadException, AddressOf Failed
+    End Sub
+
+    Private Sub Failed(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        Messages.Add(e.Exception.Message)
     End Sub
 
     Private Sub Watch_Tick(sender As Object, e As EventArgs) Handles Watch.Tick
@@ -62,5 +67,6 @@ Public Class Dialogs
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Watch.Dispose()
+        RemoveHandler Application.ThreadException, AddressOf Failed
     End Sub
 End Class

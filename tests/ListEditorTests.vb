@@ -44,4 +44,36 @@ Public Class ListEditorTests
         End Using
         Assert.AreEqual({"臥室", "整層"}, File.ReadAllLines(Beside("Room_Sort.txt")))
     End Sub
+
+    <Test>
+    Public Sub RSortEditOpensAnEmptyFileAndKeepsItemsWhenNothingIsSelected()
+        File.WriteAllText(Beside("Revonation_List.txt"), "")
+        Using dialogs As New Dialogs, form As New RSortEdit
+            form.Show()
+            form.ListBox1.Items.AddRange({"A", "B"})
+            form.ListBox1.SelectedIndex = 1
+            form.Button4.PerformClick()
+            form.Button2.PerformClick()
+            Assert.AreEqual({"A"}, form.ListBox1.Items.Cast(Of String).ToArray())
+            Assert.AreEqual({"已移到最下面"}, dialogs.Messages)
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub RoomOpensAnEmptyFileAndAddsNothingForAnEmptyAnswer()
+        Dim database As String = NewDatabase()
+        File.WriteAllText(Beside("Room_Sort.txt"), "")
+        Using dialogs As New Dialogs("", "臥室", "", "客廳"), form As New Room
+            form.Show()
+            form.Button3.PerformClick()
+            form.Button3.PerformClick()
+            form.Button6.PerformClick()
+            Assert.AreEqual(0, Query(database, "SELECT * FROM Room_List").Rows.Count)
+            form.Button3.PerformClick()
+            form.Button4.PerformClick()
+            form.Button2.PerformClick()
+            Assert.AreEqual({"臥室"}, form.ListBox1.Items.Cast(Of String).ToArray())
+            Assert.AreEqual({"已移到最下面"}, dialogs.Messages)
+        End Using
+    End Sub
 End Class

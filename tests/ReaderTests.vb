@@ -64,4 +64,23 @@ Public Class ReaderTests
         Assert.That(lines, Does.Contain("Sheet1 -> 報價明細"))
         Assert.That(lines, Does.Contain("Sheet2 -> 各項工程總額"))
     End Sub
+
+    <Test>
+    Public Sub ColumnsKeepTheirWidthsWithoutAppliedDPI()
+        TwoQuotations()
+        Dim metrics As String = "Control Panel\Desktop\WindowMetrics"
+        Try
+            For Each remove As Action In {Sub() Microsoft.Win32.Registry.CurrentUser.OpenSubKey(metrics, True).DeleteValue("AppliedDPI"),
+                                          Sub() Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(metrics)}
+                remove()
+                Using form As New Quotaion_Reader
+                    form.Show()
+                    form.Button1.PerformClick()
+                    Assert.AreEqual(180, form.DataGridView1.Columns(0).Width)
+                End Using
+            Next
+        Finally
+            Microsoft.Win32.Registry.CurrentUser.CreateSubKey(metrics).SetValue("AppliedDPI", 96)
+        End Try
+    End Sub
 End Class
