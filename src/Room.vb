@@ -13,7 +13,7 @@ Public Class Room
     ''' it when done.
     ''' </summary>
     Dim conn As OleDbConnection = New OleDbConnection(DBstr)
-    Private Sub RSortEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Room_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The file must exist; index 0 is selected below when it holds at least one line.
         Dim lines() As String = System.IO.File.ReadAllLines(Application.StartupPath & "\Room_Sort.txt")
         ListBox1.Items.Clear()
@@ -68,7 +68,7 @@ Public Class Room
         ListBox1.Items.Remove(ListBox1.SelectedItem)
     End Sub
 
-    Private Sub RSortEdit_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
+    Private Sub Room_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
         ' The file is deleted first because the writer below appends; without this the list would
         ' follow the old contents.
         My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\Room_Sort.txt")
