@@ -23,10 +23,10 @@ Public Class Main
                 Column1.Items.Add(sort)
             Else
                 Dim objDataAdapter As New OleDbDataAdapter("SELECT 名稱 FROM Room_List where 類型=?", conn)
-                Dim strname As New DataSet("Room_List")
+                Dim roomNames As New DataSet("Room_List")
                 objDataAdapter.SelectCommand.Parameters.AddWithValue("?", sort)
-                objDataAdapter.Fill(strname, "Room_List")
-                For Each row As DataRow In strname.Tables("Room_List").Rows
+                objDataAdapter.Fill(roomNames, "Room_List")
+                For Each row As DataRow In roomNames.Tables("Room_List").Rows
                     Column1.Items.Add(row("名稱"))
                 Next
                 objDataAdapter.Dispose()

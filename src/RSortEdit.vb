@@ -15,30 +15,30 @@ Public Class RSortEdit
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim FF As Integer = ListBox1.SelectedIndex
-        If FF <= 0 Then
+        Dim index As Integer = ListBox1.SelectedIndex
+        If index <= 0 Then
             MsgBox("已移到最上面")
             Exit Sub
         Else
             Dim text As String = CType(ListBox1.Items(ListBox1.SelectedIndex - 1), String)
-            Me.ListBox1.Items.RemoveAt(FF - 1)
-            Me.ListBox1.Items.Insert(FF, text)
+            Me.ListBox1.Items.RemoveAt(index - 1)
+            Me.ListBox1.Items.Insert(index, text)
         End If
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim FF As Integer = ListBox1.SelectedIndex
-        If FF < 0 Or FF >= ListBox1.Items.Count - 1 Then
+        Dim index As Integer = ListBox1.SelectedIndex
+        If index < 0 Or index >= ListBox1.Items.Count - 1 Then
             MsgBox("已移到最下面")
             Exit Sub
         Else
-            ' Swap with the item below: reinserting it at FF pushes the selected item to FF + 1,
+            ' Swap with the item below: reinserting it at index pushes the selected item to index + 1,
             ' where it is selected again. Example: selected at 1, item 2 is removed and inserted at
             ' 1, so the selection ends at 2.
             Dim text As String = CType(ListBox1.Items(ListBox1.SelectedIndex + 1), String)
-            Me.ListBox1.Items.RemoveAt(FF + 1)
-            Me.ListBox1.Items.Insert(FF, text)
-            Me.ListBox1.SelectedIndex = FF + 1
+            Me.ListBox1.Items.RemoveAt(index + 1)
+            Me.ListBox1.Items.Insert(index, text)
+            Me.ListBox1.SelectedIndex = index + 1
         End If
     End Sub
 

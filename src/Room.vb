@@ -27,30 +27,30 @@ Public Class Room
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim FF As Integer = ListBox1.SelectedIndex
-        If FF <= 0 Then
+        Dim index As Integer = ListBox1.SelectedIndex
+        If index <= 0 Then
             MsgBox("已移到最上面")
             Exit Sub
         Else
-            ' Swap with the item above: removing it shifts the selected item to FF - 1, and
-            ' reinserting it at FF puts it just below. Example: selected at 3, item 2 comes out
+            ' Swap with the item above: removing it shifts the selected item to index - 1, and
+            ' reinserting it at index puts it just below. Example: selected at 3, item 2 comes out
             ' and goes back in at 3, so the selection ends at 2.
             Dim text As String = CType(ListBox1.Items(ListBox1.SelectedIndex - 1), String)
-            Me.ListBox1.Items.RemoveAt(FF - 1)
-            Me.ListBox1.Items.Insert(FF, text)
+            Me.ListBox1.Items.RemoveAt(index - 1)
+            Me.ListBox1.Items.Insert(index, text)
         End If
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim FF As Integer = ListBox1.SelectedIndex
-        If FF < 0 Or FF >= ListBox1.Items.Count - 1 Then
+        Dim index As Integer = ListBox1.SelectedIndex
+        If index < 0 Or index >= ListBox1.Items.Count - 1 Then
             MsgBox("已移到最下面")
             Exit Sub
         Else
             Dim text As String = CType(ListBox1.Items(ListBox1.SelectedIndex + 1), String)
-            Me.ListBox1.Items.RemoveAt(FF + 1)
-            Me.ListBox1.Items.Insert(FF, text)
-            Me.ListBox1.SelectedIndex = FF + 1
+            Me.ListBox1.Items.RemoveAt(index + 1)
+            Me.ListBox1.Items.Insert(index, text)
+            Me.ListBox1.SelectedIndex = index + 1
         End If
     End Sub
 
@@ -97,16 +97,16 @@ Public Class Room
             Button5.Enabled = True
             Button6.Enabled = True
             Dim objDataAdapter As New OleDbDataAdapter
-            Dim selectedlist As String
-            Dim strname As New DataSet("Room_List")
-            selectedlist = "SELECT * FROM Room_List where 類型=?"
-            objDataAdapter = New OleDbDataAdapter(selectedlist, conn)
+            Dim selectCmd As String
+            Dim roomNames As New DataSet("Room_List")
+            selectCmd = "SELECT * FROM Room_List where 類型=?"
+            objDataAdapter = New OleDbDataAdapter(selectCmd, conn)
             ' OLE DB binds ? placeholders by position, so parameters must be added in the order
             ' they appear in the SQL.
             objDataAdapter.SelectCommand.Parameters.AddWithValue("?", ListBox1.Text)
             ' Fill opens the connection itself when it is closed and closes it again.
-            Call objDataAdapter.Fill(strname, "Room_List")
-            Me.ListBox2.DataSource = strname.Tables("Room_List")
+            Call objDataAdapter.Fill(roomNames, "Room_List")
+            Me.ListBox2.DataSource = roomNames.Tables("Room_List")
             Me.ListBox2.DisplayMember = "名稱"
         End If
     End Sub
@@ -129,13 +129,13 @@ Public Class Room
         command.Parameters.AddWithValue("?", strInput)
         command.ExecuteNonQuery()
         Dim objDataAdapter As New OleDbDataAdapter
-        Dim selectedlist As String
-        Dim strname As New DataSet("Room_List")
-        selectedlist = "SELECT * FROM Room_List where 類型=?"
-        objDataAdapter = New OleDbDataAdapter(selectedlist, conn)
+        Dim selectCmd As String
+        Dim roomNames As New DataSet("Room_List")
+        selectCmd = "SELECT * FROM Room_List where 類型=?"
+        objDataAdapter = New OleDbDataAdapter(selectCmd, conn)
         objDataAdapter.SelectCommand.Parameters.AddWithValue("?", ListBox1.Text)
-        Call objDataAdapter.Fill(strname, "Room_List")
-        Me.ListBox2.DataSource = strname.Tables("Room_List")
+        Call objDataAdapter.Fill(roomNames, "Room_List")
+        Me.ListBox2.DataSource = roomNames.Tables("Room_List")
         Me.ListBox2.DisplayMember = "名稱"
         objDataAdapter.Dispose()
         conn.Close()
@@ -154,13 +154,13 @@ Public Class Room
         deletecmd.Parameters.AddWithValue("?", ListBox2.Text)
         deletecmd.ExecuteNonQuery()
         Dim objDataAdapter As New OleDbDataAdapter
-        Dim selectedlist As String
-        Dim strname As New DataSet("Room_List")
-        selectedlist = "SELECT * FROM Room_List where 類型=?"
-        objDataAdapter = New OleDbDataAdapter(selectedlist, conn)
+        Dim selectCmd As String
+        Dim roomNames As New DataSet("Room_List")
+        selectCmd = "SELECT * FROM Room_List where 類型=?"
+        objDataAdapter = New OleDbDataAdapter(selectCmd, conn)
         objDataAdapter.SelectCommand.Parameters.AddWithValue("?", ListBox1.Text)
-        Call objDataAdapter.Fill(strname, "Room_List")
-        Me.ListBox2.DataSource = strname.Tables("Room_List")
+        Call objDataAdapter.Fill(roomNames, "Room_List")
+        Me.ListBox2.DataSource = roomNames.Tables("Room_List")
         Me.ListBox2.DisplayMember = "名稱"
         objDataAdapter.Dispose()
         conn.Close()

@@ -19,13 +19,13 @@ Public Class Startup
         Dim i As Integer
         If My.Settings.FirstStart = 0 Then
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "\temp.txt") Then
-                Dim test As String() = System.IO.File.ReadAllLines(Application.StartupPath & "\temp.txt")
-                My.Settings.NASIP = test(0)
-                My.Settings.NASACC = test(1)
-                My.Settings.NASPWD = test(2)
-                My.Settings.PSQLServer = test(4)
-                My.Settings.DataBasePath = test(3)
-                My.Settings.PicSQLPath = test(5)
+                Dim lines As String() = System.IO.File.ReadAllLines(Application.StartupPath & "\temp.txt")
+                My.Settings.NASIP = lines(0)
+                My.Settings.NASACC = lines(1)
+                My.Settings.NASPWD = lines(2)
+                My.Settings.PSQLServer = lines(4)
+                My.Settings.DataBasePath = lines(3)
+                My.Settings.PicSQLPath = lines(5)
                 My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\temp.txt")
             End If
             My.Settings.FirstStart = 1
