@@ -96,7 +96,7 @@ Public Class Room
             ListBox2.Enabled = True
             Button5.Enabled = True
             Button6.Enabled = True
-            Dim objDataAdapter As New OleDbDataAdapter
+            Dim objDataAdapter As OleDbDataAdapter
             Dim selectCmd As String
             Dim roomNames As New DataSet("Room_List")
             selectCmd = "SELECT * FROM Room_List where 類型=?"
@@ -115,7 +115,6 @@ Public Class Room
         Select Case conn.State
             Case ConnectionState.Closed
                 conn.Open()
-            Case Else
         End Select
         Dim strInput As String = InputBox("請輸入資料")
         If strInput = "" Then
@@ -128,7 +127,7 @@ Public Class Room
         command.Parameters.AddWithValue("?", ListBox1.Text)
         command.Parameters.AddWithValue("?", strInput)
         command.ExecuteNonQuery()
-        Dim objDataAdapter As New OleDbDataAdapter
+        Dim objDataAdapter As OleDbDataAdapter
         Dim selectCmd As String
         Dim roomNames As New DataSet("Room_List")
         selectCmd = "SELECT * FROM Room_List where 類型=?"
@@ -145,7 +144,6 @@ Public Class Room
         Select Case conn.State
             Case ConnectionState.Closed
                 conn.Open()
-            Case Else
         End Select
         ' Every row with this category and name is removed, so duplicate names go together.
         Dim delcmd As String = "Delete * from Room_List where 類型=? AND 名稱=?"
@@ -153,7 +151,7 @@ Public Class Room
         deletecmd.Parameters.AddWithValue("?", ListBox1.Text)
         deletecmd.Parameters.AddWithValue("?", ListBox2.Text)
         deletecmd.ExecuteNonQuery()
-        Dim objDataAdapter As New OleDbDataAdapter
+        Dim objDataAdapter As OleDbDataAdapter
         Dim selectCmd As String
         Dim roomNames As New DataSet("Room_List")
         selectCmd = "SELECT * FROM Room_List where 類型=?"

@@ -1,15 +1,11 @@
 Public Class Startup
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim mainForm As New Form
-        mainForm = Main
-        mainForm.ShowDialog()
+        Main.ShowDialog()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim reader As New Form
-        reader = Quotaion_Reader
-        reader.ShowDialog()
+        Quotaion_Reader.ShowDialog()
     End Sub
 
     Private Sub Startup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -78,12 +74,10 @@ Public Class Startup
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim settings As New Form
-        settings = Setting
-        settings.ShowDialog()
+        Setting.ShowDialog()
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs)
-        MsgBox(Application.ProductVersion.ToString)
+        MsgBox(Application.ProductVersion)
     End Sub
 End Class

@@ -66,9 +66,6 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly Adapter As New SqliteDataAdapter
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(selectCommandText As String, selectConnection As OleDbConnection)
             SelectCommand = New OleDbCommand(selectCommandText, selectConnection)
         End Sub
